@@ -335,6 +335,8 @@ Partial Class Form2
         '
         'Timer1
         '
+        Me.Timer1.Enabled = True
+        Me.Timer1.Interval = 50
         '
         'receivebytes位数
         '

@@ -88,6 +88,13 @@ Public Class Form2
         ' Sp_Receiving returns.
         Me.Invoke(New System.EventHandler(AddressOf Sp_Receiving))
     End Sub
+    ''' <summary>
+    ''' Mono's SerialPort never raises DataReceived, so this 50 ms timer hands waiting bytes to
+    ''' Sp_Receiving; where the event does fire, it finds nothing waiting.
+    ''' </summary>
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
+        If MySerialPort1.IsOpen AndAlso MySerialPort1.BytesToRead > 0 Then Sp_Receiving(sender, e)
+    End Sub
     Private Sub Sp_Receiving(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim receivestring As String = Nothing     '实例化串口变量
         Try
