@@ -38,10 +38,11 @@ Public Class Form1
             Button搜索.Enabled = True
         ElseIf ComboBox1.Items.Count = 1 Then
             ' The only port is passed on in COMn, and this window is hidden rather than closed.
+            ' ShowInTaskbar keeps the designer's value here: under Mono, changing it recreates the
+            ' minimised window inside Load, which never maps and hangs the program.
             COMn = ComboBox1.SelectedItem.ToString
             Form2.Show()
             Me.WindowState = System.Windows.Forms.FormWindowState.Minimized   '先是状态改为最小化，然后隐藏窗体
-            Me.ShowInTaskbar = True
             Me.Hide()
         ElseIf ComboBox1.Items.Count > 1 Then
             ComboBox1.DroppedDown = True   ''展开下拉列表 

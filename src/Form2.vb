@@ -37,7 +37,7 @@ Public Class Form2
     Dim 明基SSPString As String() = {"&H6", "&H14", "&H0", "&H4", "&H0", "&H34", "&H13", "&H1", "&H5", "&H65"}
     Dim 明基SSP1String As String = "06140004003413010565"
     Dim 明基DVIString As String() = {"&H6", "&H14", "&H0", "&H4", "&H0", "&H34", "&H13", "&H1", "&H0", "&H61"}
-    Dim 明基DVI1String As String = "06040004003413010061"
+    Dim 明基DVI1String As String = "06140004003413010061"
 
     '串口通信代码
     Private Sub Form2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
@@ -516,7 +516,7 @@ Public Class Form2
         End With
 
         With ListView投影机.Items.Add("  1")
-            .SubItems.AddRange(New String() {" 明  基", "06040004003413010061", "  DVI"})
+            .SubItems.AddRange(New String() {" 明  基", "06140004003413010061", "  DVI"})
         End With
 
         With ListView投影机.Items.Add("  2")
@@ -530,7 +530,7 @@ Public Class Form2
 
         K = K + 1
         With Form3.ListView投影机1.Items.Add("  " & K)
-            .SubItems.AddRange(New String() {" 明  基", "06040004003413010061", "  DVI", "  DVI", TimeString, "重新选择投影机DVI信号通道。"})
+            .SubItems.AddRange(New String() {" 明  基", "06140004003413010061", "  DVI", "  DVI", TimeString, "重新选择投影机DVI信号通道。"})
         End With
 
         K = K + 1
@@ -606,7 +606,7 @@ Public Class Form2
     ''' This handler is attached to both Closing and Closed, so Form1.Close is called once for each
     ''' event while this form shuts down.
     ''' </summary>
-    Private Sub Form_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing, Me.Closed
+    Private Sub Form_Closing(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Closing, Me.Closed
         Form1.Close()
     End Sub
 
