@@ -106,6 +106,7 @@ Public Class JobTests
         Assert.AreEqual(2, Val(form2.receivebytes位数.Text))
 
         Send("On" & vbCrLf)
+        Assert.AreEqual(6, Val(form2.receivebytes位数.Text))
         Assert.AreEqual(3, log.Items.Count)
         Assert.AreEqual(3, form2.ListView投影机.Items.Count)
     End Sub
