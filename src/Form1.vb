@@ -93,6 +93,7 @@ Public Class Form1
         '检测所有可能存在的串口，有则加入列表中
         Dim MyList As String
         '此处因需求突然改变而变动程度很大：不能改动较大的原则，现遍历COM端口，如果超过1个则显示不超过2个提示
+        ComboBox1.Items.Clear()
         For Each MyList In My.Computer.Ports.SerialPortNames   '显示所有可用串口
             ComboBox1.Items.Add(MyList)
         Next
@@ -118,9 +119,8 @@ Public Class Form1
             ComboBox1.Sorted = True
         End If
         J -= 1
-        ' This runs after every branch, so it overwrites the prompt set when several ports are
-        ' found.
-        Label1.Text = "您还可以「搜索」" & J & "次"
+        ' Only a search that finds no port shows the searches left; the prompt for several stays.
+        If ComboBox1.Items.Count = 0 Then Label1.Text = "您还可以「搜索」" & J & "次"
 
     End Sub
  

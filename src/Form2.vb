@@ -36,8 +36,8 @@ Public Class Form2
 
     Dim 明基SSPString As String() = {"&H6", "&H14", "&H0", "&H4", "&H0", "&H34", "&H13", "&H1", "&H5", "&H65"}
     Dim 明基SSP1String As String = "06140004003413010565"
-    Dim 明基DVIString As String() = {"&H6", "&H14", "&H0", "&H4", "&H0", "&H34", "&H13", "&H1", "&H0", "&H61"}
-    Dim 明基DVI1String As String = "06140004003413010061"
+    Dim 明基DVIString As String() = {"&H6", "&H14", "&H0", "&H4", "&H0", "&H34", "&H13", "&H1", "&H1", "&H61"}
+    Dim 明基DVI1String As String = "06140004003413010161"
 
     '串口通信代码
     Private Sub Form2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
@@ -84,9 +84,9 @@ Public Class Form2
 
     Sub Sp_DataReceived(ByVal sender As Object, ByVal e As System.IO.Ports.SerialDataReceivedEventArgs) Handles MySerialPort1.DataReceived
         ' DataReceived is raised on a worker thread, so the read and every control update are
-        ' moved onto the UI thread. Invoke is synchronous, so the serial thread waits until
-        ' Sp_Receiving returns.
-        Me.Invoke(New System.EventHandler(AddressOf Sp_Receiving))
+        ' moved onto the UI thread. BeginInvoke doesn't wait, so a Close on the UI thread (复位)
+        ' never waits for a serial thread that waits for the UI thread.
+        Me.BeginInvoke(New System.EventHandler(AddressOf Sp_Receiving))
     End Sub
     ''' <summary>
     ''' Mono's SerialPort never raises DataReceived, so this 50 ms timer hands waiting bytes to
@@ -516,7 +516,7 @@ Public Class Form2
         End With
 
         With ListView投影机.Items.Add("  1")
-            .SubItems.AddRange(New String() {" 明  基", "06140004003413010061", "  DVI"})
+            .SubItems.AddRange(New String() {" 明  基", "06140004003413010161", "  DVI"})
         End With
 
         With ListView投影机.Items.Add("  2")
@@ -530,7 +530,7 @@ Public Class Form2
 
         K = K + 1
         With Form3.ListView投影机1.Items.Add("  " & K)
-            .SubItems.AddRange(New String() {" 明  基", "06140004003413010061", "  DVI", "  DVI", TimeString, "重新选择投影机DVI信号通道。"})
+            .SubItems.AddRange(New String() {" 明  基", "06140004003413010161", "  DVI", "  DVI", TimeString, "重新选择投影机DVI信号通道。"})
         End With
 
         K = K + 1

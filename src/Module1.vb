@@ -144,7 +144,7 @@ Module 明基
         CH4_buf(5) = &H34
         CH4_buf(6) = &H13
         CH4_buf(7) = &H1
-        CH4_buf(8) = &H0
+        CH4_buf(8) = &H1
         CH4_buf(9) = &H61
         tyjDIV = CH4_buf
         Form2.MySerialPort1.Write(tyjDIV, 0, 10)

@@ -109,6 +109,10 @@ Public Class JobTests
         Assert.AreEqual(6, Val(form2.receivebytes位数.Text))
         Assert.AreEqual(3, log.Items.Count)
         Assert.AreEqual(3, form2.ListView投影机.Items.Count)
+
+        Send("DVI")
+        Assert.AreEqual("06140004003413010161", Texts(form2.ListView投影机.Items(0))(2))
+        Assert.AreEqual("06140004003413010161", Texts(log.Items(3))(2))
     End Sub
 
     <Test>
@@ -207,6 +211,8 @@ Public Class JobTests
         SX7500UOn(Nothing)
         Assert.AreEqual(9600, My.MyProject.Forms.Form2.MySerialPort1.BaudRate)
         CollectionAssert.AreEqual(New Byte() {&H2, &H50, &H4F, &H4E, &H3}, Receive(5))
+        Mj625DIV(Nothing)
+        CollectionAssert.AreEqual(New Byte() {&H6, &H14, &H0, &H4, &H0, &H34, &H13, &H1, &H1, &H61}, Receive(10))
     End Sub
 
     Function Receive(ByVal count As Integer) As Byte()
