@@ -32,7 +32,7 @@ Public Class Form2
     Dim 明基VGAString As String() = {"&H6", "&H14", "&H0", "&H4", "&H0", "&H34", "&H13", "&H1", "&H0", "&H60"}
     Dim 明基VGA1String As String = "06140004003413010060"
     Dim 明基SPString As String() = {"&H6", "&H14", "&H0", "&H4", "&H0", "&H34", "&H13", "&H1", "&H4", "&H64"}
-    Dim 明基SPS1tring As String = "06140004003413010464"
+    Dim 明基SP1String As String = "06140004003413010464"
 
     Dim 明基SSPString As String() = {"&H6", "&H14", "&H0", "&H4", "&H0", "&H34", "&H13", "&H1", "&H5", "&H65"}
     Dim 明基SSP1String As String = "06140004003413010565"
