@@ -107,7 +107,7 @@ Public Class Form2
                 ' returns it in one piece. DiscardInBuffer then drops any bytes that arrived after
                 ' the read.
                 Threading.Thread.Sleep(100)
-                receivestring = MySerialPort1.ReadExisting().ToString      '把串口缓冲区里面的数据全部读出来
+                receivestring = MySerialPort1.ReadExisting()      '把串口缓冲区里面的数据全部读出来
                 MySerialPort1.DiscardInBuffer()           '掏空串口缓冲区
                 '---------------------------底下处理收到的数据，比如显示接收到的字符串
             End If
