@@ -245,7 +245,7 @@ Public Class Form2
     End Sub
 
     Private Sub 版本信息ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        MsgBox("  此版本为评估用，控制信号的代码适用于明基、松下、三洋部分投影机。实际使用中控制代码根据院校或用户使用投影机的具体情况定制。", 64, "版本信息：")
+        MsgBox("  此版本为评估用，控制信号的代码适用于明基、松下、三洋部分投影机。实际使用中控制代码根据院校或用户使用投影机的具体情况定制。", MsgBoxStyle.Information, "版本信息：")
     End Sub
 
     Private Sub TimerLED黄_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
