@@ -551,7 +551,7 @@ Public Class Form2
     ''' Fills the controller list with three fixed rows. Because Clear also drops the columns, they
     ''' are rebuilt on every switch to controller mode.
     ''' </summary>
-    Private Sub bb()
+    Private Sub 中控机列表()
         With ListView中控机 'listview3
             .Clear()
             .View = View.Details
@@ -593,7 +593,7 @@ Public Class Form2
     ''' </summary>
     Private Sub ButtonZKJ_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button中控机.Click
         Beep()
-        bb()
+        中控机列表()
         ListView投影机.Visible = False
         Label被测对象.Text = "模拟：中控机"
         PictureBox投影机.Visible = False
