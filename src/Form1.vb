@@ -16,15 +16,15 @@ Public Class Form1
     ''' <remarks></remarks>
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         '检测所有可能存在的串口，有则加入列表中
-        Dim MyList As String
+        Dim portName As String
         Dim programName = Process.GetCurrentProcess.ProcessName   '自身软件不能重复打开
         ' GetUpperBound(0) is the last index, so any value above 0 means two or more processes
         ' share this name, this one included, and End stops the program at once.
         If Process.GetProcessesByName(programName).GetUpperBound(0) > 0 Then End
 
         '此处因需求突然改变而变动程度很大：不能改动较大的原则，现遍历COM端口，如果超过1个则显示不超过2个提示
-        For Each MyList In My.Computer.Ports.SerialPortNames   '显示所有可用串口
-            ComboBox1.Items.Add(MyList)
+        For Each portName In My.Computer.Ports.SerialPortNames   '显示所有可用串口
+            ComboBox1.Items.Add(portName)
         Next
         ' The list is sorted as text, so COM10 comes before COM2.
         ComboBox1.Sorted = True
@@ -91,11 +91,11 @@ Public Class Form1
             Exit Sub
         End If
         '检测所有可能存在的串口，有则加入列表中
-        Dim MyList As String
+        Dim portName As String
         '此处因需求突然改变而变动程度很大：不能改动较大的原则，现遍历COM端口，如果超过1个则显示不超过2个提示
         ComboBox1.Items.Clear()
-        For Each MyList In My.Computer.Ports.SerialPortNames   '显示所有可用串口
-            ComboBox1.Items.Add(MyList)
+        For Each portName In My.Computer.Ports.SerialPortNames   '显示所有可用串口
+            ComboBox1.Items.Add(portName)
         Next
         ComboBox1.Sorted = True
         On Error Resume Next
