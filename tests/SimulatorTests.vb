@@ -3,7 +3,7 @@
 Imports System.IO.Ports
 
 <TestFixture>
-Public Class JobTests
+Public Class SimulatorTests
     Shared ReadOnly PortName As String = If(Environment.GetEnvironmentVariable("SERIAL_PORT"), "/dev/ttyUSB0")
     Shared ReadOnly ControllerName As String = If(Environment.GetEnvironmentVariable("SERIAL_CONTROLLER"), "/tmp/controller")
     Dim controller As SerialPort
@@ -55,7 +55,7 @@ Public Class JobTests
     End Sub
 
     <Test>
-    Public Sub Job1_PickingThePortOpensForm2()
+    Public Sub PickingThePortOpensForm2()
         COMn = Nothing
         Dim form1 = My.MyProject.Forms.Form1
         form1.Show()
@@ -81,7 +81,7 @@ Public Class JobTests
     End Sub
 
     <Test>
-    Public Sub Job10_ClosingForm2ClosesForm1()
+    Public Sub ClosingForm2ClosesForm1()
         PickStandInPort()
         Dim form1 = My.MyProject.Forms.Form1
         My.MyProject.Forms.Form2.Close()
@@ -89,7 +89,7 @@ Public Class JobTests
     End Sub
 
     <Test>
-    Public Sub Job2_ProjectorCommandFillsListAndLog()
+    Public Sub ProjectorCommandFillsListAndLog()
         PickStandInPort()
         Dim form2 = My.MyProject.Forms.Form2
         Dim log = My.MyProject.Forms.Form3.ListView投影机1
@@ -116,7 +116,7 @@ Public Class JobTests
     End Sub
 
     <Test>
-    Public Sub Job3_ControllerCommandAddsOneLogRow()
+    Public Sub ControllerCommandAddsOneLogRow()
         PickStandInPort()
         Dim log = My.MyProject.Forms.Form3.ListView投影机1
         Send("XDQH")
@@ -125,7 +125,7 @@ Public Class JobTests
     End Sub
 
     <Test>
-    Public Sub Job4_ViewsSwitchBetweenProjectorAndController()
+    Public Sub ViewsSwitchBetweenProjectorAndController()
         PickStandInPort()
         Dim form2 = My.MyProject.Forms.Form2
         form2.Button中控机.PerformClick()
@@ -147,7 +147,7 @@ Public Class JobTests
     End Sub
 
     <Test>
-    Public Sub Job5_LogWindowKeepsGrowingAndLeadsBack()
+    Public Sub LogWindowKeepsGrowingAndLeadsBack()
         PickStandInPort()
         Dim form2 = My.MyProject.Forms.Form2
         Dim form3 = My.MyProject.Forms.Form3
@@ -167,7 +167,7 @@ Public Class JobTests
     End Sub
 
     <Test>
-    Public Sub Job6_ResetReopensThePortAndRestartsNumbering()
+    Public Sub ResetReopensThePortAndRestartsNumbering()
         PickStandInPort()
         Dim form2 = My.MyProject.Forms.Form2
         Dim log = My.MyProject.Forms.Form3.ListView投影机1
@@ -185,7 +185,7 @@ Public Class JobTests
     End Sub
 
     <Test>
-    Public Sub Job7_AboutOpensForm4UntilItsTimerCloses()
+    Public Sub AboutOpensForm4UntilItsTimerCloses()
         PickStandInPort()
         My.MyProject.Forms.Form2.Button关于.PerformClick()
         Dim form4 = My.MyProject.Forms.Form4
@@ -195,7 +195,7 @@ Public Class JobTests
     End Sub
 
     <Test>
-    Public Sub Job8_ClockShowsThePCsTimeOnBothForms()
+    Public Sub ClockShowsThePCsTimeOnBothForms()
         PickStandInPort()
         Dim form2 = My.MyProject.Forms.Form2
         Assert.IsTrue(WaitUntil(Function() form2.Label1.Text.StartsWith("电脑当前时间:" & TimeString.Substring(0, 5))))
@@ -203,7 +203,7 @@ Public Class JobTests
     End Sub
 
     <Test>
-    Public Sub Job9_ModuleSubsWriteTheirFramesThroughForm2sPort()
+    Public Sub ModuleSubsWriteTheirFramesThroughForm2sPort()
         PickStandInPort()
         Mj625On(Nothing)
         Assert.AreEqual(115200, My.MyProject.Forms.Form2.MySerialPort1.BaudRate)
